@@ -98,7 +98,7 @@ Public Class FrmProva3
         AM.Register(BtnAulaPozioni, Function() If(Global.Corso_Incantesimi.Module1.aiutolettura, IO.Path.Combine(Application.StartupPath, "Media", "ritorna_aula.wav"), Nothing), False, True)
         ' Picks the clip matching the number of trials passed so far; counts outside 1–4 give
         ' Nothing.
-        AM.Register(LblProvaSuperata, Function() If(Global.Corso_Incantesimi.Module1.aiutolettura, If(Global.Corso_Incantesimi.Module1.provesuperate = 1, IO.Path.Combine(Application.StartupPath, "Media", "prova_superata1.wav"), If(Global.Corso_Incantesimi.Module1.provesuperate = 2, IO.Path.Combine(Application.StartupPath, "Media", "prova_superata2.wav"), If(Global.Corso_Incantesimi.Module1.provesuperate = 3, IO.Path.Combine(Application.StartupPath, "Media", "prova_superata3.wav"), If(Global.Corso_Incantesimi.Module1.provesuperate = 4, IO.Path.Combine(Application.StartupPath, "Media", "prova_superata4.wav"), Nothing))))), False, True)
+        AM.Register(LblProvaSuperata, Function() If(Global.Corso_Incantesimi.Module1.aiutolettura, If(Global.Corso_Incantesimi.Module1.provesuperate = 1, IO.Path.Combine(Application.StartupPath, "Media", "prova_superata1.wav"), If(Global.Corso_Incantesimi.Module1.provesuperate = 2, IO.Path.Combine(Application.StartupPath, "Media", "prova_superata2.wav"), If(Global.Corso_Incantesimi.Module1.provesuperate = 3, IO.Path.Combine(Application.StartupPath, "Media", "prova_superata3.wav"), If(Global.Corso_Incantesimi.Module1.provesuperate = 4, IO.Path.Combine(Application.StartupPath, "Media", "prova_superata4.wav"), Nothing)))), Nothing), False, True)
 
     End Sub
     ''' <summary>
