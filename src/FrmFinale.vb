@@ -240,6 +240,7 @@ Public Class FrmFinale
         TextBox1.Focus()
         LblCorsoSuperato.Visible = True
         PicAttestato.Visible = False
+        RegistraControlli()
     End Sub
 
     Private Async Sub TextBox1_KeyDown(sender As Object, e As KeyEventArgs) Handles TextBox1.KeyDown

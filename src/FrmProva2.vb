@@ -169,6 +169,7 @@ Public Class FrmProva2
     ''' holding the button is handled by MouseDown and MouseUp.
     ''' </summary>
     Private Sub BtnVia_Click(sender As Object, e As EventArgs) Handles BtnVia.Click
+        If aiuto Then Exit Sub
 
         Dim scaleX As Double
         Dim scaleY As Double
@@ -587,7 +588,7 @@ Public Class FrmProva2
             ' These branches test for 1 or for more than 1, so any sum containing a 0 falls
             ' through to the zero message.
             If primonumero = 1 And secondonumero = 1 Then
-                LblCommento.Text = $"ALZA  {primonumero} DITO, POI ALZANE UN ALTR0 E CONTA. "
+                LblCommento.Text = $"ALZA  {primonumero} DITO, POI ALZANE UN ALTRO E CONTA. "
             ElseIf primonumero = 1 And secondonumero > 1 Then
                 LblCommento.Text = $"ALZA {primonumero} DITO , POI ALZA ALTRE  {secondonumero} DITA E CONTA. "
             ElseIf primonumero > 1 And secondonumero = 1 Then
