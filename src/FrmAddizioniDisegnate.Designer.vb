@@ -616,6 +616,8 @@ Partial Class FrmAddizioniDisegnate
         Label1.Anchor = AnchorStyles.None
         Label1.AutoSize = True
         Label1.BorderStyle = BorderStyle.Fixed3D
+        ' Under Mono, GDI text rendering sizes this bordered AutoSize label too short and draws no text.
+        Label1.UseCompatibleTextRendering = True
         TableLayoutPanel1.SetColumnSpan(Label1, 4)
         Label1.Font = New Font("Arial", 36F, FontStyle.Bold, GraphicsUnit.Point, CByte(0))
         Label1.ForeColor = Color.White

@@ -266,6 +266,8 @@ Public Class FrmFinale
             LblCorsoSuperato.Text = "Scarica l'attestato e la lettera segreta per " + " salvarli sul tuo computer o stamparli." + vbCrLf + " Conserva la lettera: ti servirà per l'esame finale della MathMagicSchool!"
             ' The buttons take the row where the name box was, and AutoSize makes the row fit
             ' their 90-pixel height plus margins.
+            ' Mono's TableLayoutPanel still gives the hidden box its cell, so it leaves the panel.
+            TableLayoutPanel1.Controls.Remove(TextBox1)
             TableLayoutPanel1.SetCellPosition(contenitore, New TableLayoutPanelCellPosition(0, 1))
             TableLayoutPanel1.RowStyles(1).SizeType = SizeType.AutoSize
             contenitore.Anchor = AnchorStyles.None
