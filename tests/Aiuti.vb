@@ -11,6 +11,8 @@ Module Aiuti
 
     Private Function AvviaFilo() As Thread
         Dim filo As New Thread(Sub()
+                                   ' As the Visual Basic application start does.
+                                   Application.SetCompatibleTextRenderingDefault(False)
                                    SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
                                    For Each azione In coda.GetConsumingEnumerable()
                                        azione()

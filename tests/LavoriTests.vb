@@ -67,6 +67,18 @@ Public Class LavoriTests
                  Apri(prova, Function() prova.LblInfo.Text.StartsWith("PER LANCIARE"))
                  prova.BtnVia.PerformClick()
                  Attendi(Function() Pronto1(prova))
+                 ' The sum is drawn in white inside the label's border.
+                 Dim etichetta = prova.Label1
+                 Using disegno As New Bitmap(etichetta.Width, etichetta.Height)
+                     etichetta.DrawToBitmap(disegno, New Rectangle(Point.Empty, etichetta.Size))
+                     Dim bianchi = 0
+                     For x = 3 To etichetta.Width - 4
+                         For y = 3 To etichetta.Height - 4
+                             If disegno.GetPixel(x, y).ToArgb() = Color.White.ToArgb() Then bianchi += 1
+                         Next
+                     Next
+                     Assert.True(bianchi > 100, "pixel bianchi " & bianchi)
+                 End Using
                  ' A sum with a zero second addend opens the box at once; answer it and go on.
                  While Addendi(prova.Label1.Text)(1) = 0
                      RispondiProva1(prova, True)
