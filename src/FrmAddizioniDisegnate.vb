@@ -19,6 +19,11 @@ Public Class FrmAddizioniDisegnate
         Else
             DISATTIVASUONIToolStripMenuItem.Text = "ATTIVA SUONI"
         End If
+        If aiutolettura = False Then
+            AIUTOLETTURAToolStripMenuItem.Text = "ATTIVA AIUTO LETTURA"
+        Else
+            AIUTOLETTURAToolStripMenuItem.Text = "DISATTIVA AIUTO LETTURA"
+        End If
 
         ' Size and location are restored only for a Normal window, and location only when one has
         ' been saved; StartPosition must be Manual for it to apply.
@@ -202,12 +207,6 @@ Public Class FrmAddizioniDisegnate
             DISATTIVASUONIToolStripMenuItem.Text = "ATTIVA SUONI"
         Else
             DISATTIVASUONIToolStripMenuItem.Text = "DISATTIVA SUONI"
-        End If
-
-        If aiutolettura = False Then
-            AIUTOLETTURAToolStripMenuItem.Text = "ATTIVA AIUTO LETTURA"
-        Else
-            AIUTOLETTURAToolStripMenuItem.Text = "DISATTIVA AIUTO LETTURA"
         End If
 
 

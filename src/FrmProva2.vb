@@ -68,6 +68,11 @@ Public Class FrmProva2
         Else
             DISATTIVASUONIToolStripMenuItem.Text = "ATTIVA SUONI"
         End If
+        If aiutolettura = False Then
+            AIUTOLETTURAToolStripMenuItem.Text = "ATTIVA AIUTO LETTURA"
+        Else
+            AIUTOLETTURAToolStripMenuItem.Text = "DISATTIVA AIUTO LETTURA"
+        End If
 
         If LayoutManager.LastState = FormWindowState.Normal Then
             ' Applica dimensioni prima
@@ -525,11 +530,6 @@ Public Class FrmProva2
             DISATTIVASUONIToolStripMenuItem.Text = "ATTIVA SUONI"
         Else
             DISATTIVASUONIToolStripMenuItem.Text = "DISATTIVA SUONI"
-        End If
-        If aiutolettura = False Then
-            AIUTOLETTURAToolStripMenuItem.Text = "ATTIVA AIUTO LETTURA"
-        Else
-            AIUTOLETTURAToolStripMenuItem.Text = "DISATTIVA AIUTO LETTURA"
         End If
         LblInfo.Text = "PER SUPERARE LA PROVA DEVI RIPORRE TUTTI I LIBRI NEGLI SCAFFALI, CON LA FORZA DEI TUOI INCANTESIMI. PREMI VIA E SEGUI I COMANDI."
         RegistraControlli()

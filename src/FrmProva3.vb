@@ -52,7 +52,8 @@ Public Class FrmProva3
     End Sub
     ''' <summary>
     ''' Restores the window size and position that LayoutManager.Salva saved before the form was
-    ''' hidden. The sound menu text is re-read because the flag is shared with other forms.
+    ''' hidden. The sound and reading-help menu texts are re-read because the flags are shared with
+    ''' other forms.
     ''' </summary>
     Private Sub Form_VisibleChanged(sender As Object, e As EventArgs) Handles Me.VisibleChanged
         Me.WindowState = LayoutManager.LastState
@@ -60,6 +61,11 @@ Public Class FrmProva3
             DISATTIVASUONIToolStripMenuItem.Text = "DISATTIVA SUONI"
         Else
             DISATTIVASUONIToolStripMenuItem.Text = "ATTIVA SUONI"
+        End If
+        If Global.Corso_Incantesimi.Module1.aiutolettura = False Then
+            AIUTOLETTURAToolStripMenuItem.Text = "ATTIVA AIUTO LETTURA"
+        Else
+            AIUTOLETTURAToolStripMenuItem.Text = "DISATTIVA AIUTO LETTURA"
         End If
         ' Size and location apply only to a normal window; a maximised one takes its bounds from
         ' the screen.
@@ -523,11 +529,6 @@ Public Class FrmProva3
             DISATTIVASUONIToolStripMenuItem.Text = "ATTIVA SUONI"
         Else
             DISATTIVASUONIToolStripMenuItem.Text = "DISATTIVA SUONI"
-        End If
-        If Global.Corso_Incantesimi.Module1.aiutolettura = False Then
-            AIUTOLETTURAToolStripMenuItem.Text = "ATTIVA AIUTO LETTURA"
-        Else
-            AIUTOLETTURAToolStripMenuItem.Text = "DISATTIVA AIUTO LETTURA"
         End If
         LblInfo.Text = "PER SUPERARE LA PROVA DEVI CONDURRE LA MAGHETTA FINO " &
                 "ALLA PERGAMENA CHE SPIEGA L'INCANTESIMO. PREMI VIA E SEGUI I COMANDI."

@@ -28,6 +28,12 @@ Public Class FrmProva4
         Else
             DISATTIVASUONIToolStripMenuItem.Text = "ATTIVA SUONI"
         End If
+        'Gestione aiuto lettura
+        If aiutolettura = False Then
+            AIUTOLETTURAToolStripMenuItem.Text = "ATTIVA AIUTO LETTURA"
+        Else
+            AIUTOLETTURAToolStripMenuItem.Text = "DISATTIVA AIUTO LETTURA"
+        End If
 
         ' Ripristina dimensioni e posizione solo se NON massimizzato
         If LayoutManager.LastState = FormWindowState.Normal Then
@@ -412,12 +418,6 @@ Public Class FrmProva4
             DISATTIVASUONIToolStripMenuItem.Text = "ATTIVA SUONI"
         Else
             DISATTIVASUONIToolStripMenuItem.Text = "DISATTIVA SUONI"
-        End If
-        'Gestione aiuto lettura
-        If aiutolettura = False Then
-            AIUTOLETTURAToolStripMenuItem.Text = "ATTIVA AIUTO LETTURA"
-        Else
-            AIUTOLETTURAToolStripMenuItem.Text = "DISATTIVA AIUTO LETTURA"
         End If
         LblInfo.Text = "PER SUPERARE LA PROVA DEVI ESERCITARTI CON L'INCANTESIMO " &
          "E FRIZZARE TUTTE LE GIRANDOLE! " &

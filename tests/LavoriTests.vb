@@ -48,14 +48,27 @@ Public Class LavoriTests
                  Apri(aula, Function() aula.Visible)
                  Dim pulsanti = {aula.Button1, aula.Button2, aula.Button3, aula.Button4}
                  Dim prove As Form() = {Forms.FrmAddizioniDisegnate, Forms.FrmProva2, Forms.FrmProva3, Forms.FrmProva4}
-                 For i = 0 To 3
-                     aula.Show()
-                     Dim livello = 1 + i Mod 2
-                     ScegliLivello(pulsanti(i), livello)
-                     Assert.True(prove(i).Visible)
-                     Assert.False(aula.Visible)
-                     Assert.Equal(livello, Module1.livello)
-                     Assert.Equal(i + 1, Module1.prova)
+                 Dim aiuti = {Forms.FrmAddizioniDisegnate.AIUTOLETTURAToolStripMenuItem, Forms.FrmProva2.AIUTOLETTURAToolStripMenuItem,
+                     Forms.FrmProva3.AIUTOLETTURAToolStripMenuItem, Forms.FrmProva4.AIUTOLETTURAToolStripMenuItem}
+                 Dim ritorni = {Forms.FrmAddizioniDisegnate.TORNAINAULAToolStripMenuItem, Forms.FrmProva2.TORNAINAULAToolStripMenuItem,
+                     Forms.FrmProva3.TORNAINAULAToolStripMenuItem, Forms.FrmProva4.TORNAINAULAToolStripMenuItem}
+                 ' The second round, after reading help was switched in the classroom, shows each
+                 ' trial again with the matching menu label.
+                 For Each etichetta In {"ATTIVA AIUTO LETTURA", "DISATTIVA AIUTO LETTURA"}
+                     For i = 0 To 3
+                         aula.Show()
+                         Dim livello = 1 + i Mod 2
+                         ScegliLivello(pulsanti(i), livello)
+                         Assert.True(prove(i).Visible)
+                         Assert.False(aula.Visible)
+                         Assert.Equal(livello, Module1.livello)
+                         Assert.Equal(i + 1, Module1.prova)
+                         Dim info = prove(i).Controls.Find("LblInfo", True)(0)
+                         Attendi(Function() info.Text.StartsWith("PER "))
+                         Assert.Equal(etichetta, aiuti(i).Text)
+                         ritorni(i).PerformClick()
+                     Next
+                     aula.AIUTOLETTURAToolStripMenuItem.PerformClick()
                  Next
              End Sub)
     End Sub
