@@ -78,15 +78,6 @@ Public Class FrmFinale
                 ' Configura il documento da stampare
                 Using printDocument As New PrintDocument()
                     Try
-                        ' Imposta la stampante virtuale per salvare in PDF
-                        printDocument.PrinterSettings.PrinterName = "Microsoft Print to PDF"
-                        ' Landscape matches the wide shape of the certificate.
-                        printDocument.DefaultPageSettings.Landscape = True
-
-                        ' Imposta il percorso e il nome del file selezionato dall'utente
-                        printDocument.PrinterSettings.PrintToFile = True
-                        printDocument.PrinterSettings.PrintFileName = saveFileDialog.FileName ' Percorso scelto dall'utente
-
                         ' Print runs PrintPage synchronously and only once, because HasMorePages
                         ' is never set. The bitmap is therefore still alive here, and the Finally
                         ' below disposes of it only after printing.
@@ -122,6 +113,14 @@ Public Class FrmFinale
 
                         ' Esegui la stampa
                         Try
+                            ' Imposta la stampante virtuale per salvare in PDF
+                            printDocument.PrinterSettings.PrinterName = "Microsoft Print to PDF"
+                            ' Landscape matches the wide shape of the certificate.
+                            printDocument.DefaultPageSettings.Landscape = True
+
+                            ' Imposta il percorso e il nome del file selezionato dall'utente
+                            printDocument.PrinterSettings.PrintToFile = True
+                            printDocument.PrinterSettings.PrintFileName = saveFileDialog.FileName ' Percorso scelto dall'utente
                             printDocument.Print()
                         Catch ex As Exception
                             MessageBox.Show("Errore: " & ex.Message, "Errore", MessageBoxButtons.OK, MessageBoxIcon.Error)

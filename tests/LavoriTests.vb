@@ -223,6 +223,18 @@ Public Class LavoriTests
                  Pompa(100)
                  Dim pulsante = finale.BtnScaricaLettera
                  Assert.True(finale.ClientRectangle.Contains(finale.RectangleToClient(pulsante.RectangleToScreen(pulsante.ClientRectangle))))
+                 ' Downloading the certificate: Save in the dialog, then the program's own error
+                 ' message, because this machine has no "Microsoft Print to PDF" printer.
+                 Dim salva As New Windows.Forms.Timer With {.Interval = 100}
+                 AddHandler salva.Tick, Sub()
+                                            For Each dialogo In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Text = "Save As").ToList()
+                                                dialogo.Controls.OfType(Of Button)().First(Function(b) b.Text = "Save").PerformClick()
+                                            Next
+                                        End Sub
+                 salva.Start()
+                 finale.BtnScarica.PerformClick()
+                 salva.Dispose()
+                 Assert.Equal(1, MessaggiChiusi)
                  finale.BtnAttestato.PerformClick()
                  Assert.True(finale.PicAttestato.Visible)
                  Dim attestato = CType(finale.PicAttestato.Image, Bitmap)
