@@ -97,7 +97,7 @@ Partial Class FrmProva2
         Me.PanelButton.Name = "PanelButton"
         Me.PanelButton.RowCount = 6
         Me.PanelButton.RowStyles.Add(New System.Windows.Forms.RowStyle())
-        Me.PanelButton.RowStyles.Add(New System.Windows.Forms.RowStyle())
+        Me.PanelButton.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 55.0!))
         Me.PanelButton.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Percent, 3.092784!))
         Me.PanelButton.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Percent, 80.41238!))
         Me.PanelButton.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Percent, 12.37114!))

@@ -94,7 +94,7 @@ Partial Class FrmProva4
         PanelButton.Name = "PanelButton"
         PanelButton.RowCount = 6
         PanelButton.RowStyles.Add(New RowStyle())
-        PanelButton.RowStyles.Add(New RowStyle())
+        PanelButton.RowStyles.Add(New RowStyle(SizeType.Absolute, 55F))
         PanelButton.RowStyles.Add(New RowStyle(SizeType.Percent, 3.0927837F))
         PanelButton.RowStyles.Add(New RowStyle(SizeType.Percent, 80.41238F))
         PanelButton.RowStyles.Add(New RowStyle(SizeType.Percent, 12.371135F))

@@ -141,6 +141,18 @@ Public Class LavoriTests
                  Pompa(200)
                  Assert.False(prova.PicAiuto.Visible)
                  Assert.Equal(somma, prova.LblAddizione.Text)
+                 ' The completion screen keeps the back button at its designed height.
+                 Dim altezza = prova.BtnAulaPozioni.Height
+                 For i = 2 To 10
+                     Attendi(Function() prova.BoxRisultato.Enabled)
+                     n = Addendi(prova.LblAddizione.Text)
+                     Rispondi(prova.BoxRisultato, n(0) + n(1))
+                 Next
+                 Attendi(Function() prova.LblProvaSuperata.Visible AndAlso prova.BtnAulaPozioni.Enabled, 20000)
+                 Pompa(100)
+                 Assert.Equal(altezza, prova.BtnAulaPozioni.Height)
+                 prova.BtnAulaPozioni.PerformClick()
+                 Assert.True(Forms.FrmIntro.Visible)
              End Sub)
     End Sub
 
@@ -169,20 +181,27 @@ Public Class LavoriTests
         SuUi(Sub()
                  Dim prova = Forms.FrmProva4
                  Apri(prova, Function() prova.LblInfo.Text.StartsWith("PER SUPERARE"))
+                 Dim altezza = prova.BtnAulaPozioni.Height
                  prova.BtnVia.PerformClick()
-                 For i = 1 To 7
+                 For i = 1 To 10
                      Attendi(Function() prova.BoxRisultato.Enabled)
                      Dim mostrato = Addendi(prova.LblAddizione1.Text)(0)
                      Dim risultato = Addendi(prova.LblAddizione2.Text)(0)
                      If i <= 6 Then
                          Assert.EndsWith("+", prova.LblAddizione1.Text)
                          Assert.True(prova.BoxRisultato.Left > prova.LblAddizione1.Left)
-                     Else
+                     ElseIf i = 7 Then
                          Assert.StartsWith("+", prova.LblAddizione1.Text)
                          Assert.True(prova.BoxRisultato.Left < prova.LblAddizione1.Left)
                      End If
                      Rispondi(prova.BoxRisultato, risultato - mostrato)
                  Next
+                 ' The completion screen keeps the back button at its designed height.
+                 Attendi(Function() prova.LblProvaSuperata.Visible AndAlso prova.BtnAulaPozioni.Enabled, 20000)
+                 Pompa(100)
+                 Assert.Equal(altezza, prova.BtnAulaPozioni.Height)
+                 prova.BtnAulaPozioni.PerformClick()
+                 Assert.True(Forms.FrmIntro.Visible)
              End Sub)
     End Sub
 
