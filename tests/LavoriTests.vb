@@ -20,6 +20,16 @@ Public Class LavoriTests
         Rispondi(prova.BoxRisultato, n(0) + n(1) + If(giusta, 0, 1))
     End Sub
 
+    ' Waits for a trial's completion screen, checks that the back button kept its designed
+    ' height, and goes back to the classroom with it.
+    Private Sub TornaInAulaDallaProvaSuperata(superata As Label, aula As Button, altezza As Integer)
+        Attendi(Function() superata.Visible AndAlso aula.Enabled, 20000)
+        Pompa(100)
+        Assert.Equal(altezza, aula.Height)
+        aula.PerformClick()
+        Assert.True(Forms.FrmIntro.Visible)
+    End Sub
+
     <Fact>
     Sub MenuAulaCambiaAiutoLetturaESuoni()
         SuUi(Sub()
@@ -148,11 +158,7 @@ Public Class LavoriTests
                      n = Addendi(prova.LblAddizione.Text)
                      Rispondi(prova.BoxRisultato, n(0) + n(1))
                  Next
-                 Attendi(Function() prova.LblProvaSuperata.Visible AndAlso prova.BtnAulaPozioni.Enabled, 20000)
-                 Pompa(100)
-                 Assert.Equal(altezza, prova.BtnAulaPozioni.Height)
-                 prova.BtnAulaPozioni.PerformClick()
-                 Assert.True(Forms.FrmIntro.Visible)
+                 TornaInAulaDallaProvaSuperata(prova.LblProvaSuperata, prova.BtnAulaPozioni, altezza)
              End Sub)
     End Sub
 
@@ -196,12 +202,7 @@ Public Class LavoriTests
                      End If
                      Rispondi(prova.BoxRisultato, risultato - mostrato)
                  Next
-                 ' The completion screen keeps the back button at its designed height.
-                 Attendi(Function() prova.LblProvaSuperata.Visible AndAlso prova.BtnAulaPozioni.Enabled, 20000)
-                 Pompa(100)
-                 Assert.Equal(altezza, prova.BtnAulaPozioni.Height)
-                 prova.BtnAulaPozioni.PerformClick()
-                 Assert.True(Forms.FrmIntro.Visible)
+                 TornaInAulaDallaProvaSuperata(prova.LblProvaSuperata, prova.BtnAulaPozioni, altezza)
              End Sub)
     End Sub
 
