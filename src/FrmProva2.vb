@@ -357,7 +357,7 @@ Public Class FrmProva2
             AxWindowsMediaPlayer1.Visible = False
             MessageBox.Show("IL VIDEO NON PUO' ESSERE RIPRODOTTO, MA PUOI COMUNQUE CONTINUARE IL GIOCO.")
             PanelButton.Visible = True
-            Contenitore.Visible = False
+            Contenitore.Visible = True
             Bordo1.Visible = False
             Bordo2.Visible = False
             BtnAulaPozioni.Enabled = True
