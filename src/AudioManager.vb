@@ -91,7 +91,7 @@ Public Class AudioManager
         ElseIf TypeOf obj Is String Then
             Dim path = DirectCast(obj, String)
             If IO.File.Exists(path) Then
-                Return New IO.FileStream(path, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.Read)
+                Return New IO.MemoryStream(IO.File.ReadAllBytes(path))
             End If
         End If
         Return Nothing

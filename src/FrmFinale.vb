@@ -282,6 +282,8 @@ Public Class FrmFinale
                 ' length.
                 Dim point As New PointF(575, 370) ' Posizione del nome
                 g.DrawString(TextBox1.Text, font, brush, point) ' Disegna il nome sull'immagine
+                font.Dispose()
+                brush.Dispose()
             End Using
             PicAttestato.Image = originalImage ' Imposta l'immagine modificata in PicAttestato
         End If

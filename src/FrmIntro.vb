@@ -119,6 +119,7 @@ Public Class FrmIntro
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Call LayoutManager.Salva(Me)
+        My.Computer.Audio.Stop()
         ' prova is set before ShowDialog so that it holds the number of the chosen challenge, 1 to
         ' 4, while the dialog is open.
         prova = 1

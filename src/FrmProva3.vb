@@ -659,7 +659,7 @@ Public Class FrmProva3
 
         Animate()
 
-        PicMaghetta.Anchor = Top
+        PicMaghetta.Anchor = AnchorStyles.Top
 
         ' The free track is the panel width minus both pictures, cut into ten segments, so ten
         ' right answers bring the witch to the scroll. Example: 920 − 98 − 100 = 722, giving a

@@ -189,6 +189,7 @@ Module Module1
 
         ' 9) Applichiamo la region
         Dim reg As New Region(gp)
+        gp.Dispose()
         pic.Region = reg
         pic.Invalidate()
         pic.Refresh()
@@ -360,6 +361,7 @@ Module Module1
                                Dim progress = elapsed / duration
                                If progress >= 1.0 Then
                                    t.Stop()
+                                   t.Dispose()
                                    ' Imposta la posizione finale e completa
                                    ctrl.Location = endPos
                                    tcs.TrySetResult(True)
