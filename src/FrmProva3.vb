@@ -8,8 +8,8 @@ Public Class FrmProva3
     Private aiuto As Boolean = False
     Private dragOffset As Point
     Private viagioco As Boolean = False
-    Private arraylabeltarget() As System.Reflection.Emit.Label
-    Private arraylabeldrag() As System.Reflection.Emit.Label
+    Private arraylabeltarget() As Label
+    Private arraylabeldrag() As Label
     Private secondoesercizio As Boolean
     Private primonumero As Integer
     Private secondonumero As Integer
@@ -44,7 +44,6 @@ Public Class FrmProva3
         CentraMediaPlayer()
 
         If PicMaghetta.Visible AndAlso PicMaghetta.Tag IsNot Nothing Then
-            Dim percentuale As Integer = CInt(PicMaghetta.Tag)
             ' Rebuilds the left position from the saved percentage on the new track width, e.g. 50
             ' on a 722-pixel track gives 361.
             PicMaghetta.Left = CInt(PicMaghetta.Tag * (PanelMaghetta.Width - PicPergamena.Width - PicMaghetta.Width) / 100)
@@ -57,19 +56,19 @@ Public Class FrmProva3
     ''' </summary>
     Private Sub Form_VisibleChanged(sender As Object, e As EventArgs) Handles Me.VisibleChanged
         Me.WindowState = LayoutManager.LastState
-        If Global.Corso_Incantesimi.Module1.suoni Then
+        If suoni Then
             DISATTIVASUONIToolStripMenuItem.Text = "DISATTIVA SUONI"
         Else
             DISATTIVASUONIToolStripMenuItem.Text = "ATTIVA SUONI"
         End If
-        If Global.Corso_Incantesimi.Module1.aiutolettura = False Then
+        If aiutolettura = False Then
             AIUTOLETTURAToolStripMenuItem.Text = "ATTIVA AIUTO LETTURA"
         Else
             AIUTOLETTURAToolStripMenuItem.Text = "DISATTIVA AIUTO LETTURA"
         End If
         ' Size and location apply only to a normal window; a maximised one takes its bounds from
         ' the screen.
-        If LayoutManager.LastState = FormWindowState.Normal AndAlso LayoutManager.LastState = FormWindowState.Normal Then
+        If LayoutManager.LastState = FormWindowState.Normal Then
             Me.Size = LayoutManager.LastSize
             If LayoutManager.HasLocation Then
                 Me.StartPosition = FormStartPosition.Manual
@@ -84,27 +83,27 @@ Public Class FrmProva3
     Public Sub RegistraControlli()
         ' Etichetta informativa
         AM.Register(LblInfo,
-        Function() If(Global.Corso_Incantesimi.Module1.aiutolettura AndAlso (Not primoingresso And viagioco),
+        Function() If(aiutolettura AndAlso (Not primoingresso And viagioco),
                       IO.Path.Combine(Application.StartupPath, "Media", "consegna_prova3.wav"), Nothing),
         False, True)
 
         'pulsante via
         AM.Register(BtnVia,
-        Function() If(Global.Corso_Incantesimi.Module1.aiutolettura,
+        Function() If(aiutolettura,
                       If(Not aiuto, IO.Path.Combine(Application.StartupPath, "Media", "btn_via.wav"),
                       IO.Path.Combine(Application.StartupPath, "Media", "aiuto.wav")), Nothing),
         False, True)
 
         ' Etichetta LblCommento (due suoni alternativi)
         AM.Register(LblCommento,
-        Function() If(Global.Corso_Incantesimi.Module1.aiutolettura AndAlso rispostagiusta = True, IO.Path.Combine(Application.StartupPath, "Media", "ottimo.wav"),
-                      If(Global.Corso_Incantesimi.Module1.aiutolettura AndAlso rispostaerrata = True, IO.Path.Combine(Application.StartupPath, "Media", "peccato.wav"), Nothing)),
+        Function() If(aiutolettura AndAlso rispostagiusta = True, IO.Path.Combine(Application.StartupPath, "Media", "ottimo.wav"),
+                      If(aiutolettura AndAlso rispostaerrata = True, IO.Path.Combine(Application.StartupPath, "Media", "peccato.wav"), Nothing)),
         False, True)
 
-        AM.Register(BtnAulaPozioni, Function() If(Global.Corso_Incantesimi.Module1.aiutolettura, IO.Path.Combine(Application.StartupPath, "Media", "ritorna_aula.wav"), Nothing), False, True)
+        AM.Register(BtnAulaPozioni, Function() If(aiutolettura, IO.Path.Combine(Application.StartupPath, "Media", "ritorna_aula.wav"), Nothing), False, True)
         ' Picks the clip matching the number of trials passed so far; counts outside 1–4 give
         ' Nothing.
-        AM.Register(LblProvaSuperata, Function() If(Global.Corso_Incantesimi.Module1.aiutolettura, If(Global.Corso_Incantesimi.Module1.provesuperate = 1, IO.Path.Combine(Application.StartupPath, "Media", "prova_superata1.wav"), If(Global.Corso_Incantesimi.Module1.provesuperate = 2, IO.Path.Combine(Application.StartupPath, "Media", "prova_superata2.wav"), If(Global.Corso_Incantesimi.Module1.provesuperate = 3, IO.Path.Combine(Application.StartupPath, "Media", "prova_superata3.wav"), If(Global.Corso_Incantesimi.Module1.provesuperate = 4, IO.Path.Combine(Application.StartupPath, "Media", "prova_superata4.wav"), Nothing)))), Nothing), False, True)
+        AM.Register(LblProvaSuperata, Function() If(aiutolettura, If(provesuperate = 1, IO.Path.Combine(Application.StartupPath, "Media", "prova_superata1.wav"), If(provesuperate = 2, IO.Path.Combine(Application.StartupPath, "Media", "prova_superata2.wav"), If(provesuperate = 3, IO.Path.Combine(Application.StartupPath, "Media", "prova_superata3.wav"), If(provesuperate = 4, IO.Path.Combine(Application.StartupPath, "Media", "prova_superata4.wav"), Nothing)))), Nothing), False, True)
 
     End Sub
     ''' <summary>
@@ -139,19 +138,19 @@ Public Class FrmProva3
     End Sub
     ''' <summary>
     ''' Only column 1, row 2 is painted. It holds the number line, the start arrow and, after a
-    ''' right answer, one arc per step. colRiga holds the column index and colColonna the row index.
+    ''' right answer, one arc per step.
     ''' </summary>
     Private Sub PanelButton_CellPaint(sender As Object, e As TableLayoutCellPaintEventArgs) Handles PanelButton.CellPaint
-        Dim colRiga As Integer = 1
-        Dim colColonna As Integer = 2
+        Dim colonna As Integer = 1
+        Dim riga As Integer = 2
         If disegna Then
             ' Sizes are designed for 1024 × 768; a 2048-wide panel gives scaleX 2 and a 70-pixel
             ' arrow.
             Dim refSize As New Size(1024, 768)
-            Dim scaleX As Double = CDbl(PanelButton.Width) / CDbl(refSize.Width)
-            Dim scaleY As Double = CDbl(PanelButton.Height) / CDbl(refSize.Height)
-            If e.Column = colRiga AndAlso e.Row = colColonna Then
-                Select Case Global.Corso_Incantesimi.Module1.livello
+            Dim scaleX As Double = PanelButton.Width / refSize.Width
+            Dim scaleY As Double = PanelButton.Height / refSize.Height
+            If e.Column = colonna AndAlso e.Row = riga Then
+                Select Case livello
                     Case 1
                         Dim img As Image = My.Resources.linea10
                         e.Graphics.DrawImage(img, e.CellBounds)
@@ -170,7 +169,7 @@ Public Class FrmProva3
                     ' Measured from the panel top, not the cell top.
                     Dim Ytop As Integer = CInt(60 * scaleY)
                     ' Calcola la X centrale in base alla cella + scala
-                    Select Case Global.Corso_Incantesimi.Module1.livello
+                    Select Case livello
                         Case 1
                             ' Level 1 splits the cell into 10.5 slots and level 2 into 21, and
                             ' number n sits at Left + 5 + n × slot. Example: on a cell 840 wide
@@ -193,7 +192,7 @@ Public Class FrmProva3
                         Dim altezzaArco As Integer = 50
                         Dim larghezzaArco As Integer
                         Dim XleftArco As Integer
-                        Select Case Global.Corso_Incantesimi.Module1.livello
+                        Select Case livello
                             Case 1
                                 larghezzaArco = CInt(e.CellBounds.Width / 10.5)
                                 XleftArco = CInt(e.CellBounds.Left + 5 + (e.CellBounds.Width / 10.5) * primonumero)
@@ -266,7 +265,7 @@ Public Class FrmProva3
     ''' </summary>
     Private Sub BtnVia_MouseDown(sender As Object, e As EventArgs) Handles BtnVia.MouseDown
         If aiuto Then
-            If Global.Corso_Incantesimi.Module1.aiutolettura Then
+            If aiutolettura Then
                 Dim aiutoaudio As String = IO.Path.Combine(Application.StartupPath, "Media", "esempio_prova3.wav")
                 My.Computer.Audio.Play(aiutoaudio, AudioPlayMode.Background)
             End If
@@ -327,7 +326,7 @@ Public Class FrmProva3
         Me.PanelMaghetta.Visible = False
         LblCommento.Visible = False
         provasuperata3 = True
-        Global.Corso_Incantesimi.Module1.provesuperate += 1
+        provesuperate += 1
         LblInfo.Text = ""
 
         LblInfo.Enabled = False
@@ -335,7 +334,7 @@ Public Class FrmProva3
 
         ' provesuperate is shared by all trials, so the message counts spells done overall, not
         ' which trial this was. Values above 4 leave the label text unchanged.
-        Select Case Global.Corso_Incantesimi.Module1.provesuperate
+        Select Case provesuperate
             Case 1
                 LblProvaSuperata.Text = ("COMPLIMENTI!" & vbCrLf &
                                          "HAI LANCIATO IL TUO " & vbCrLf &
@@ -422,13 +421,13 @@ Public Class FrmProva3
         End If
     End Sub
     Private Sub AIUTOLETTURAToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AIUTOLETTURAToolStripMenuItem.Click
-        If Global.Corso_Incantesimi.Module1.aiutolettura Then
-            Global.Corso_Incantesimi.Module1.aiutolettura = False
+        If aiutolettura Then
+            aiutolettura = False
             LblInfo.Cursor = Cursors.Default
             AIUTOLETTURAToolStripMenuItem.Text = "ATTIVA AIUTO LETTURA"
 
         Else
-            Global.Corso_Incantesimi.Module1.aiutolettura = True
+            aiutolettura = True
             ' Audio.Play throws when the file cannot be played; the reading aid stays on and only
             ' the message reports it.
             Try
@@ -467,11 +466,11 @@ Public Class FrmProva3
         End If
     End Sub
     Private Sub DisattivaSuoniToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DISATTIVASUONIToolStripMenuItem.Click
-        If Global.Corso_Incantesimi.Module1.suoni Then
-            Global.Corso_Incantesimi.Module1.suoni = False
+        If suoni Then
+            suoni = False
             DISATTIVASUONIToolStripMenuItem.Text = "ATTIVA SUONI"
         Else
-            Global.Corso_Incantesimi.Module1.suoni = True
+            suoni = True
             DISATTIVASUONIToolStripMenuItem.Text = "DISATTIVA SUONI"
         End If
     End Sub
@@ -525,7 +524,7 @@ Public Class FrmProva3
         Bordo2.Visible = False
         CentraMediaPlayer()
 
-        If Global.Corso_Incantesimi.Module1.suoni = False Then
+        If suoni = False Then
             DISATTIVASUONIToolStripMenuItem.Text = "ATTIVA SUONI"
         Else
             DISATTIVASUONIToolStripMenuItem.Text = "DISATTIVA SUONI"
@@ -545,10 +544,7 @@ Public Class FrmProva3
     ''' </summary>
     Public Async Function Animate() As Task(Of Boolean)
 
-        Dim tcs As New TaskCompletionSource(Of Boolean)()
-
-        Dim DelayTarget1 = CInt(secondonumero)
-        For prova As Integer = 1 To DelayTarget1
+        For prova As Integer = 1 To secondonumero
             ' The loop variable shadows the field; Me.prova is the count that CellPaint reads.
             Me.prova = prova
             If prova = 1 Then
@@ -558,10 +554,8 @@ Public Class FrmProva3
             Await Task.Delay(DelayArchetti)
         Next
 
-        tcs.TrySetResult(True)
-
-        Await tcs.Task
         Return True
+
 
 
     End Function
@@ -575,7 +569,7 @@ Public Class FrmProva3
         BoxRisultato.Clear()
         BoxRisultato.Enabled = True
         disegnofinito = False
-        Select Case Global.Corso_Incantesimi.Module1.livello
+        Select Case livello
             Case 1
 
                 ' Random.Next never returns its upper bound, so both numbers fall in 0–8, and the
@@ -683,7 +677,7 @@ Public Class FrmProva3
 
         punti += 1
 
-        If Global.Corso_Incantesimi.Module1.suoni Then
+        If suoni Then
             PlayVictorySound()
         End If
 
@@ -712,7 +706,7 @@ Public Class FrmProva3
         rispostaerrata = True
         LblCommento.Text = "CHE PECCATO! HAI FATTO UN ERRORE! LA MAGHETTA RESTA FERMA UN GIRO."
 
-        If Global.Corso_Incantesimi.Module1.suoni Then
+        If suoni Then
             PlayFailureSound()
         End If
 
