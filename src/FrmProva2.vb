@@ -180,9 +180,9 @@ Public Class FrmProva2
         Dim scaleY As Double
         ' Positions are rebuilt from the designer values multiplied by this ratio. Example: with
         ' scaleX 1.5 the PanelScaffale width is CInt(601.5) = 602.
-        scaleX = CDbl(Contenitore.Width) / initSize_contenitore.Width
-        scaleY = CDbl(Contenitore.Height) / initSize_contenitore.Height
-        Contenitore.Size = New Size(CInt(790 * scaleX), CInt(536 * scaleY))
+        scaleX = Contenitore.Width / initSize_contenitore.Width
+        scaleY = Contenitore.Height / initSize_contenitore.Height
+        Contenitore.Size = New Size(CInt(initSize_contenitore.Width * scaleX), CInt(initSize_contenitore.Height * scaleY))
         PanelScaffale.Size = New Size(CInt(401 * scaleX), CInt(235 * scaleY))
         PanelScaffale.Location = New Point(CInt(210 * scaleX), CInt(104 * scaleY))
         Libro1.BackgroundImage = My.Resources.libro1
@@ -195,7 +195,7 @@ Public Class FrmProva2
         Libro8.BackgroundImage = My.Resources.libro8
         Libro9.BackgroundImage = My.Resources.libro9
         Libro10.BackgroundImage = My.Resources.libro10
-        LblCommento.BackColor = Color.FromArgb(CType(CType(231, Byte), Integer), CType(CType(196, Byte), Integer), CType(CType(137, Byte), Integer))
+        LblCommento.BackColor = Color.FromArgb(231, 196, 137)
         LblAddizione.Visible = True
         viagioco = True
         PicAiuto.Visible = False
@@ -402,7 +402,6 @@ Public Class FrmProva2
         If aiutolettura Then
             aiutolettura = False
             LblInfo.Cursor = Cursors.Default
-            LblProvaSuperata.Cursor = Cursors.Hand
             AIUTOLETTURAToolStripMenuItem.Text = "ATTIVA AIUTO LETTURA"
             LblProvaSuperata.Cursor = Cursors.Default
         Else
@@ -630,8 +629,8 @@ Public Class FrmProva2
 
         Dim scaleX As Double
         Dim scaleY As Double
-        scaleX = CDbl(Contenitore.Width) / initSize_contenitore.Width
-        scaleY = CDbl(Contenitore.Height) / initSize_contenitore.Height
+        scaleX = Contenitore.Width / initSize_contenitore.Width
+        scaleY = Contenitore.Height / initSize_contenitore.Height
         ' There are five slots per shelf, with tops 13 and 140 and lefts 24, 98, 170, 243 and 318,
         ' all multiplied by the scale. Example: scaleY 1.5 gives a top of CInt(19.5) = 20, because
         ' CInt rounds halves to even.

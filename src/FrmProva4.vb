@@ -11,7 +11,7 @@ Public Class FrmProva4
         AxWindowsMediaPlayer1.Left = (Me.ClientSize.Width - AxWindowsMediaPlayer1.Width) \ 2
         AxWindowsMediaPlayer1.Top = (Me.ClientSize.Height - AxWindowsMediaPlayer1.Height) \ 2
     End Sub
-    Private Sub FrmAddizioniDisegnate_Resize(sender As Object, e As EventArgs) Handles MyBase.Resize
+    Private Sub FrmProva4_Resize(sender As Object, e As EventArgs) Handles MyBase.Resize
         ' Ricentra il media player
         CentraMediaPlayer()
     End Sub
@@ -19,7 +19,7 @@ Public Class FrmProva4
     ''' This runs both when the form is shown and when it is hidden. The saved window state is
     ''' applied each time.
     ''' </summary>
-    Private Sub FrmAddizioniDisegnate_VisibleChanged(sender As Object, e As EventArgs) Handles MyBase.VisibleChanged
+    Private Sub FrmProva4_VisibleChanged(sender As Object, e As EventArgs) Handles MyBase.VisibleChanged
         ' Ripristina lo stato salvato
         Me.WindowState = LayoutManager.LastState
         'Gestisce i suoni
@@ -305,7 +305,6 @@ Public Class FrmProva4
         If aiutolettura = True Then
             aiutolettura = False
             LblInfo.Cursor = Cursors.Default
-            LblProvaSuperata.Cursor = Cursors.Hand
             AIUTOLETTURAToolStripMenuItem.Text = "ATTIVA AIUTO LETTURA"
             LblProvaSuperata.Cursor = Cursors.Default
 
@@ -342,7 +341,7 @@ Public Class FrmProva4
             ' Application.Exit closes forms with CloseReason.ApplicationExitCall, so confirming
             ' here or from the ESCI menu doesn't ask a second time.
             Dim risultatochiusura As DialogResult = MessageBox.Show("Sei sicuro di voler uscire?", "Conferma uscita", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
-            If risultatochiusura = Windows.Forms.DialogResult.No Then
+            If risultatochiusura = DialogResult.No Then
                 e.Cancel = True
             Else
                 'Libera le eventuali risorse presenti sul FromClosed invece che sul FormClosing.
@@ -438,7 +437,7 @@ Public Class FrmProva4
         Scalex = Contenitore.Width / initSize_contenitore.Width
         scaley = Contenitore.Height / initSize_contenitore.Height
         PanelAddizione.BackColor = Color.FromArgb(167, 205, 133)
-        Contenitore.Size = New Size(CInt(790 * Scalex), CInt(536 * scaley))
+        Contenitore.Size = New Size(CInt(initSize_contenitore.Width * Scalex), CInt(initSize_contenitore.Height * scaley))
         PanelAddizione.Size = New Size(430 * Scalex, 130 * scaley)
         PanelAddizione.Location = New Point(CInt((Contenitore.Width - PanelAddizione.Width) / 2), CInt(115 * scaley))
         LblAddizione1.Width = 160 * Scalex
