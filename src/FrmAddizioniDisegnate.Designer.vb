@@ -60,7 +60,7 @@ Partial Class FrmAddizioniDisegnate
         PicSferaMagica5 = New PictureBox()
         PicSferaMagica4 = New PictureBox()
         PicSferaMagica3 = New PictureBox()
-        PicsferaMagica2 = New PictureBox()
+        PicSferaMagica2 = New PictureBox()
         PicSferaMagica1 = New PictureBox()
         PicSferaMagica = New PictureBox()
         Label1 = New Label()
@@ -89,7 +89,7 @@ Partial Class FrmAddizioniDisegnate
         CType(PicSferaMagica5, ComponentModel.ISupportInitialize).BeginInit()
         CType(PicSferaMagica4, ComponentModel.ISupportInitialize).BeginInit()
         CType(PicSferaMagica3, ComponentModel.ISupportInitialize).BeginInit()
-        CType(PicsferaMagica2, ComponentModel.ISupportInitialize).BeginInit()
+        CType(PicSferaMagica2, ComponentModel.ISupportInitialize).BeginInit()
         CType(PicSferaMagica1, ComponentModel.ISupportInitialize).BeginInit()
         CType(PicSferaMagica, ComponentModel.ISupportInitialize).BeginInit()
         CType(AxWindowsMediaPlayer1, ComponentModel.ISupportInitialize).BeginInit()
@@ -363,7 +363,7 @@ Partial Class FrmAddizioniDisegnate
         TableLayoutPanel1.Controls.Add(PicSferaMagica5, 6, 1)
         TableLayoutPanel1.Controls.Add(PicSferaMagica4, 5, 1)
         TableLayoutPanel1.Controls.Add(PicSferaMagica3, 4, 1)
-        TableLayoutPanel1.Controls.Add(PicsferaMagica2, 3, 1)
+        TableLayoutPanel1.Controls.Add(PicSferaMagica2, 3, 1)
         TableLayoutPanel1.Controls.Add(PicSferaMagica1, 2, 1)
         TableLayoutPanel1.Controls.Add(PicSferaMagica, 1, 1)
         TableLayoutPanel1.Controls.Add(Label1, 4, 0)
@@ -578,16 +578,16 @@ Partial Class FrmAddizioniDisegnate
         PicSferaMagica3.TabIndex = 5
         PicSferaMagica3.TabStop = False
         ' 
-        ' PicsferaMagica2
+        ' PicSferaMagica2
         ' 
-        PicsferaMagica2.Anchor = AnchorStyles.None
-        PicsferaMagica2.BackgroundImageLayout = ImageLayout.Zoom
-        PicsferaMagica2.Location = New Point(184, 140)
-        PicsferaMagica2.Margin = New Padding(5, 3, 5, 3)
-        PicsferaMagica2.Name = "PicsferaMagica2"
-        PicsferaMagica2.Size = New Size(60, 95)
-        PicsferaMagica2.TabIndex = 4
-        PicsferaMagica2.TabStop = False
+        PicSferaMagica2.Anchor = AnchorStyles.None
+        PicSferaMagica2.BackgroundImageLayout = ImageLayout.Zoom
+        PicSferaMagica2.Location = New Point(184, 140)
+        PicSferaMagica2.Margin = New Padding(5, 3, 5, 3)
+        PicSferaMagica2.Name = "PicSferaMagica2"
+        PicSferaMagica2.Size = New Size(60, 95)
+        PicSferaMagica2.TabIndex = 4
+        PicSferaMagica2.TabStop = False
         ' 
         ' PicSferaMagica1
         ' 
@@ -694,7 +694,7 @@ Partial Class FrmAddizioniDisegnate
         CType(PicSferaMagica5, ComponentModel.ISupportInitialize).EndInit()
         CType(PicSferaMagica4, ComponentModel.ISupportInitialize).EndInit()
         CType(PicSferaMagica3, ComponentModel.ISupportInitialize).EndInit()
-        CType(PicsferaMagica2, ComponentModel.ISupportInitialize).EndInit()
+        CType(PicSferaMagica2, ComponentModel.ISupportInitialize).EndInit()
         CType(PicSferaMagica1, ComponentModel.ISupportInitialize).EndInit()
         CType(PicSferaMagica, ComponentModel.ISupportInitialize).EndInit()
         CType(AxWindowsMediaPlayer1, ComponentModel.ISupportInitialize).EndInit()
@@ -736,7 +736,7 @@ Partial Class FrmAddizioniDisegnate
     Friend WithEvents PicSferaMagica As PictureBox
     Friend WithEvents Label1 As Label
     Friend WithEvents BoxRisultato As TextBox
-    Friend WithEvents PicsferaMagica2 As PictureBox
+    Friend WithEvents PicSferaMagica2 As PictureBox
     Friend WithEvents PicSferaMagica1 As PictureBox
     Friend WithEvents PicSferaMagica7 As PictureBox
     Friend WithEvents PicSferaMagica6 As PictureBox

@@ -177,7 +177,7 @@ Public Class FrmAddizioniDisegnate
 
         ' Index order is left to right, top row first (0..9), then the bottom row (10..19). The
         ' slot arithmetic in the wand and cancel handlers depends on this order.
-        ArrayPicSfera = {PicSferaMagica, PicSferaMagica1, PicsferaMagica2, PicSferaMagica3, PicSferaMagica4, PicSferaMagica5,
+        ArrayPicSfera = {PicSferaMagica, PicSferaMagica1, PicSferaMagica2, PicSferaMagica3, PicSferaMagica4, PicSferaMagica5,
             PicSferaMagica6, PicSferaMagica7, PicSferaMagica8, PicSferaMagica9, PicSferaMagica10, PicSferaMagica11, PicSferaMagica12,
             PicSferaMagica13, PicSferaMagica14, PicSferaMagica15, PicSferaMagica16, PicSferaMagica17, PicSferaMagica18, PicSferaMagica19}
 
@@ -520,7 +520,6 @@ Public Class FrmAddizioniDisegnate
         If aiutolettura = True Then
             aiutolettura = False
             LblInfo.Cursor = Cursors.Default
-            LblProvaSuperata.Cursor = Cursors.Hand
             AIUTOLETTURAToolStripMenuItem.Text = "ATTIVA AIUTO LETTURA"
             LblProvaSuperata.Cursor = Cursors.Default
         Else

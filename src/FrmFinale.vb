@@ -6,12 +6,12 @@ Public Class FrmFinale
     Private AM As New AudioManager(500, 1000)
 
     Public Sub RegistraControlli()
-        ' The lambda reads Aiutolettura each time AM calls it, not at registration, so a later
+        ' The lambda reads aiutolettura each time AM calls it, not at registration, so a later
         ' change to the flag takes effect.
-        AM.Register(BtnAttestato, Function() If(Aiutolettura, Path.Combine(Application.StartupPath, "Media", "guarda_attestato.wav"), Nothing), False, True)
-        AM.Register(BtnScarica, Function() If(Aiutolettura, Path.Combine(Application.StartupPath, "Media", "scarica_attestato.wav"), Nothing), False, True)
-        AM.Register(BtnLettera, Function() If(Aiutolettura, Path.Combine(Application.StartupPath, "Media", "scopri_lettera.wav"), Nothing), False, True)
-        AM.Register(BtnScaricaLettera, Function() If(Aiutolettura, Path.Combine(Application.StartupPath, "Media", "scarica_lettera.wav"), Nothing), False, True)
+        AM.Register(BtnAttestato, Function() If(aiutolettura, Path.Combine(Application.StartupPath, "Media", "guarda_attestato.wav"), Nothing), False, True)
+        AM.Register(BtnScarica, Function() If(aiutolettura, Path.Combine(Application.StartupPath, "Media", "scarica_attestato.wav"), Nothing), False, True)
+        AM.Register(BtnLettera, Function() If(aiutolettura, Path.Combine(Application.StartupPath, "Media", "scopri_lettera.wav"), Nothing), False, True)
+        AM.Register(BtnScaricaLettera, Function() If(aiutolettura, Path.Combine(Application.StartupPath, "Media", "scarica_lettera.wav"), Nothing), False, True)
     End Sub
 
     Protected Overrides ReadOnly Property CreateParams As CreateParams
@@ -27,12 +27,10 @@ Public Class FrmFinale
     Private Sub Form_VisibleChanged(sender As Object, e As EventArgs) Handles Me.VisibleChanged
         If LayoutManager.LastState = FormWindowState.Normal Then
             Me.WindowState = LayoutManager.LastState
-            If LayoutManager.LastState = FormWindowState.Normal Then
-                Me.Size = LayoutManager.LastSize
-                If LayoutManager.HasLocation Then
-                    Me.StartPosition = FormStartPosition.Manual
-                    Me.Location = LayoutManager.LastLocation
-                End If
+            Me.Size = LayoutManager.LastSize
+            If LayoutManager.HasLocation Then
+                Me.StartPosition = FormStartPosition.Manual
+                Me.Location = LayoutManager.LastLocation
             End If
         End If
     End Sub

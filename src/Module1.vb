@@ -48,7 +48,6 @@ Module Module1
         .BackgroundImageLayout = originale.BackgroundImageLayout,
         .SizeMode = originale.SizeMode
     }
-        clone.Size = originale.Size
         clone.BackColor = Color.Transparent ' facoltativo: permette trasparenze
 
         Return clone
@@ -215,7 +214,7 @@ Module Module1
                                    ' the target.
                                    Dim startX = ctrl.Left
                                    Dim startY = ctrl.Top
-                                   ' interpolazione lineare semplice (isObvious)
+                                   ' interpolazione lineare semplice
                                    Dim curX = CInt(startX + (target.X - startX) * progress)
                                    Dim curY = CInt(startY + (target.Y - startY) * progress)
                                    ctrl.Location = New Point(curX, curY)
@@ -223,7 +222,7 @@ Module Module1
                                    ' progress is 1.05, but the control is then set exactly on the
                                    ' target in the same tick.
                                    If t > duration Then
-                                       ctrl.Location = New Point(target.X, target.Y)
+                                       ctrl.Location = target
                                        timer.Stop()
                                        timer.Dispose()
                                        timer = Nothing
@@ -247,7 +246,7 @@ Module Module1
                                    t += 1
                                    Dim progress = t / duration
 
-                                   ' interpolazione easeOutBack (isElastic)
+                                   ' interpolazione easeOutBack
                                    Dim s = 1.0 ' parametro "ritorno"
                                    Dim pFix = progress - 1
                                    ' With s = 1 the curve reaches the target at half time and
@@ -258,7 +257,7 @@ Module Module1
                                    Dim curY = CInt(startY + (target.Y - startY) * (pFix * pFix * ((s + 1) * pFix + s) + 1))
                                    ctrl.Location = New Point(curX, curY)
                                    If t >= duration Then
-                                       ctrl.Location = New Point(target.X, target.Y)
+                                       ctrl.Location = target
                                        timer.Stop()
                                        timer.Dispose()
                                        tcs.TrySetResult(True)
