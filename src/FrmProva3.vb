@@ -557,7 +557,6 @@ Public Class FrmProva3
         Return True
 
 
-
     End Function
 
     Public Async Sub NuovoOggetto()
